@@ -13,10 +13,11 @@ Public Class main
         Dim kesz As Boolean = False
         While Not kesz
             If FolderBrowserDialog1.ShowDialog() = DialogResult.OK Then
-                path = FolderBrowserDialog1.SelectedPath + "\data\cargrp.dat"
-                If My.Computer.FileSystem.FileExists(path) = False Then
+                Dim uj As String = FolderBrowserDialog1.SelectedPath + "\data\cargrp.dat"
+                If My.Computer.FileSystem.FileExists(uj) = False Then
                     MsgBox(msgbt5)
                 Else
+                    path = uj
                     kesz = True
                 End If
             Else
