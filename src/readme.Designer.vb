@@ -30,13 +30,13 @@ Partial Class readme
         Me.TextBox1.Name = "TextBox1"
         Me.TextBox1.ReadOnly = True
         Me.TextBox1.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
-        Me.TextBox1.Size = New System.Drawing.Size(420, 260)
+        Me.TextBox1.Size = New System.Drawing.Size(500, 260)
         Me.TextBox1.TabIndex = 1
         Me.TextBox1.TabStop = False
         '
         'Button1
         '
-        Me.Button1.Location = New System.Drawing.Point(322, 281)
+        Me.Button1.Location = New System.Drawing.Point(402, 281)
         Me.Button1.Name = "Button1"
         Me.Button1.Size = New System.Drawing.Size(110, 23)
         Me.Button1.TabIndex = 0
@@ -47,7 +47,7 @@ Partial Class readme
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.CancelButton = Me.Button1
-        Me.ClientSize = New System.Drawing.Size(444, 316)
+        Me.ClientSize = New System.Drawing.Size(524, 316)
         Me.Controls.Add(Me.Button1)
         Me.Controls.Add(Me.TextBox1)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
