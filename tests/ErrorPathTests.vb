@@ -30,7 +30,7 @@ Public Class ErrorPathTests
         Run(Sub()
                 Start()
                 Answer(Sub() Forms.main.SATallózásaToolStripMenuItem.PerformClick(), Pick(Work), Says(Forms.main.msgbt5), Press("Cancel"))
-                File.WriteAllText(Cargrp, File.ReadAllText(Cargrp).Replace("majestic, tahoma", "bmx"))
+                Alter("majestic, tahoma", "bmx")
                 Forms.main.OlvasásToolStripMenuItem.PerformClick()
                 Assert.Equal("bmx", Forms.main.TextBox1.Text)
             End Sub)

@@ -61,6 +61,11 @@ Public MustInherit Class GuiTest
         Forms.main.Show()
     End Sub
 
+    ''' <summary>Changes the game's file behind the program's back.</summary>
+    Protected Sub Alter(cars As String, instead As String)
+        File.WriteAllText(Cargrp, File.ReadAllText(Cargrp).Replace(cars, instead))
+    End Sub
+
     Protected Function Boxes() As String()
         Dim m = Forms.main
         Return {m.TextBox1.Text, m.TextBox2.Text, m.TextBox3.Text, m.TextBox4.Text, m.TextBox5.Text, m.TextBox6.Text, m.TextBox7.Text, m.TextBox8.Text}
@@ -74,12 +79,18 @@ Public MustInherit Class GuiTest
         Dim seen As Integer = 0
         Dim last As Form = Nothing
         Dim failure As Exception = Nothing
+        Dim since As DateTime
         Dim timer As New Timer With {.Interval = 50}
         AddHandler timer.Tick,
             Sub()
                 Dim top = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f.Visible AndAlso f.Modal)
+                If top IsNot Nothing AndAlso top Is last AndAlso DateTime.Now > since.AddSeconds(10) Then
+                    If failure Is Nothing Then failure = New TimeoutException(top.Name + " stayed open")
+                    top.Close()
+                End If
                 If top Is Nothing OrElse top Is last Then Return
                 last = top
+                since = DateTime.Now
                 seen += 1
                 Dim act = If(seen > steps.Length, Sub(f As Form) f.Close(), steps(seen - 1))
                 ' Later, from the window's own loop: Mono ticks no timer while its Tick runs.

@@ -59,7 +59,7 @@ Public Class JobTests
         Run(Sub()
                 Start()
                 Forms.main.TextBox2.Text = "bmx"
-                File.WriteAllText(Cargrp, File.ReadAllText(Cargrp).Replace("sultan, stratum, elegy", "tug"))
+                Alter("sultan, stratum, elegy", "tug")
                 Forms.main.OlvasásToolStripMenuItem.PerformClick()
                 Assert.Equal(Defaults.Take(6).Concat({"tug"}).Concat(Defaults.Skip(7)), Boxes())
             End Sub)
@@ -84,7 +84,7 @@ Public Class JobTests
 
     <Fact>
     Public Sub GangcarsBackToDefaultFillsTheBoxesButNotTheFile()
-        File.WriteAllText(Cargrp, File.ReadAllText(Cargrp).Replace("majestic, tahoma", "bmx"))
+        Alter("majestic, tahoma", "bmx")
         Dim before = File.ReadAllText(Cargrp)
         Run(Sub()
                 Start()
@@ -97,7 +97,7 @@ Public Class JobTests
     ''' <summary>Yes ends in Application.Restart, which would start a second test host: it is tried by running the program.</summary>
     <Fact>
     Public Sub RestoreOriginalFileAsksFirstAndNoKeepsTheFile()
-        File.WriteAllText(Cargrp, File.ReadAllText(Cargrp).Replace("majestic, tahoma", "bmx"))
+        Alter("majestic, tahoma", "bmx")
         Dim before = File.ReadAllText(Cargrp)
         Run(Sub()
                 Start()
