@@ -150,16 +150,19 @@ Public Class JobTests
     Public Sub ReadMeShowsTheFileOfTheLanguage()
         Run(Sub()
                 Start()
-                Dim shows = Function(name As String) CType(
-                    Sub(f As Form)
-                        Assert.Same(Forms.readme, f)
-                        Assert.Equal(File.ReadAllText(name), Forms.readme.TextBox1.Text)
-                        Forms.readme.Button1.PerformClick()
-                    End Sub, Action(Of Form))
-                Answer(Sub() Forms.main.RídmíToolStripMenuItem.PerformClick(), shows("readme_eng.txt"))
+                Answer(Sub() Forms.main.RídmíToolStripMenuItem.PerformClick(), Shows("readme_eng.txt"))
                 Forms.main.EnglishToolStripMenuItem.PerformClick()
-                Answer(Sub() Forms.main.RídmíToolStripMenuItem.PerformClick(), shows("readme_hun.txt"))
+                Answer(Sub() Forms.main.RídmíToolStripMenuItem.PerformClick(), Shows("readme_hun.txt"))
                 Assert.False(Forms.readme.Visible)
             End Sub)
     End Sub
+
+    ''' <summary>Checks that the Read me dialog shows this file, then clicks its button.</summary>
+    Private Function Shows(name As String) As Action(Of Form)
+        Return Sub(f)
+                   Assert.Same(Forms.readme, f)
+                   Assert.Equal(File.ReadAllText(name), Forms.readme.TextBox1.Text)
+                   Forms.readme.Button1.PerformClick()
+               End Sub
+    End Function
 End Class
