@@ -34,14 +34,14 @@ Public Class main
 
     ''' <summary>
     ''' mentker is set True only by a cancelled first-run setup and by a restore, so every other
-    ''' close asks. Yes saves, No closes without saving, Cancel keeps the form open.
+    ''' close asks. Yes saves, No closes without saving, Cancel or a failed save keeps the form open.
     ''' </summary>
     Private Sub main_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         If mentker = False Then
             Dim valasz As MsgBoxResult = MsgBox(msgbt7, MsgBoxStyle.YesNoCancel + MsgBoxStyle.Question)
             Select Case valasz
                 Case MsgBoxResult.Yes
-                    ment()
+                    e.Cancel = Not ment()
                 Case MsgBoxResult.Cancel
                     e.Cancel = True
             End Select
@@ -349,10 +349,10 @@ Public Class main
         TextBox8.Text = TextBox8.Text.Replace(vbTab, "")
         TextBox8.Text = TextBox8.Text.Replace("  ", "")
 
-        ' These two lines are discarded, and ment writes nothing in their place, so a saved file
-        ' lacks them.
+        ' These two lines start vege, so ment writes them back after the gang lines.
         For a As Integer = 33 To 34
             Dim olvas As String = sr.ReadLine
+            vege = vege + olvas + vbCrLf
         Next
 
         For a As Integer = 35 To 40
@@ -372,9 +372,9 @@ Public Class main
 #Region "Mentés"
     ''' <summary>
     ''' Writes eleje, then the eight gang lines in the order bload reads them, then vege. Any
-    ''' exception is caught and reported, so callers such as FormClosing carry on either way.
+    ''' exception is caught and reported; the result says whether the file was written.
     ''' </summary>
-    Private Sub ment()
+    Private Function ment() As Boolean
         Try
             Dim sw As New System.IO.StreamWriter(path)
             sw.WriteLine(eleje)
@@ -389,10 +389,12 @@ Public Class main
             sw.Write(vege)
             sw.Close()
             MsgBox(msgbt1, MsgBoxStyle.Information)
+            Return True
         Catch
             MsgBox(msgbt2, MsgBoxStyle.Exclamation)
+            Return False
         End Try
-    End Sub
+    End Function
 #End Region
 
     Private Sub AProgirólToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AProgirólToolStripMenuItem.Click
@@ -407,9 +409,14 @@ Public Class main
     Private Sub EredetiFájlToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EredetiFájlToolStripMenuItem.Click
         Dim valasz As MsgBoxResult = MsgBox(msgbt6, MsgBoxStyle.Question + MsgBoxStyle.YesNo)
         If valasz = MsgBoxResult.Yes Then
-            ' "origfile" is resolved against the current directory and overwrites path. This is
-            ' outside any Try, so a missing file throws here.
-            IO.File.Copy("origfile", path, True)
+            ' "origfile" is resolved against the current directory and overwrites path. If it
+            ' can't be copied, the failure message is shown and nothing restarts.
+            Try
+                IO.File.Copy("origfile", path, True)
+            Catch
+                MsgBox(msgbt2, MsgBoxStyle.Exclamation)
+                Exit Sub
+            End Try
             MsgBox(msgbt9, MsgBoxStyle.Information)
             ' Setting mentker first stops the close prompt during restart from offering a save,
             ' which would overwrite the restored file with the box contents.

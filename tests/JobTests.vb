@@ -74,7 +74,7 @@ Public Class JobTests
                 Answer(Sub() Forms.main.MentésToolStripMenuItem.PerformClick(), Says(Forms.main.msgbt1))
                 Dim gangs = original.Skip(25).Take(8).ToArray()
                 gangs(1) = "bmx, tug" + New String(CChar(vbTab), 5) + "# Gang 2 (FAMILIES - PLAYER - BLACK)"
-                Assert.Equal(original.Take(25).Concat(gangs).Concat(original.Skip(35)), File.ReadAllLines(Cargrp))
+                Assert.Equal(original.Take(25).Concat(gangs).Concat(original.Skip(33)), File.ReadAllLines(Cargrp))
                 Dim saved = Boxes()
                 Forms.main.TextBox2.Text = ""
                 Forms.main.OlvasásToolStripMenuItem.PerformClick()
