@@ -31,8 +31,8 @@ Partial Class main
         Me.ToolStripSeparator1 = New System.Windows.Forms.ToolStripSeparator()
         Me.KilépésToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.NyelvekToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.EnglishToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.MagyarToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.EnglishToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.SegítségToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.AProgirólToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.RídmíToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
@@ -132,22 +132,22 @@ Partial Class main
         '
         'NyelvekToolStripMenuItem
         '
-        Me.NyelvekToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.EnglishToolStripMenuItem, Me.MagyarToolStripMenuItem})
+        Me.NyelvekToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.MagyarToolStripMenuItem, Me.EnglishToolStripMenuItem})
         Me.NyelvekToolStripMenuItem.Name = "NyelvekToolStripMenuItem"
         Me.NyelvekToolStripMenuItem.Size = New System.Drawing.Size(57, 20)
         Me.NyelvekToolStripMenuItem.Text = "Nyelvek"
-        '
-        'EnglishToolStripMenuItem
-        '
-        Me.EnglishToolStripMenuItem.Name = "EnglishToolStripMenuItem"
-        Me.EnglishToolStripMenuItem.Size = New System.Drawing.Size(121, 22)
-        Me.EnglishToolStripMenuItem.Text = "Magyar"
         '
         'MagyarToolStripMenuItem
         '
         Me.MagyarToolStripMenuItem.Name = "MagyarToolStripMenuItem"
         Me.MagyarToolStripMenuItem.Size = New System.Drawing.Size(121, 22)
-        Me.MagyarToolStripMenuItem.Text = "English"
+        Me.MagyarToolStripMenuItem.Text = "Magyar"
+        '
+        'EnglishToolStripMenuItem
+        '
+        Me.EnglishToolStripMenuItem.Name = "EnglishToolStripMenuItem"
+        Me.EnglishToolStripMenuItem.Size = New System.Drawing.Size(121, 22)
+        Me.EnglishToolStripMenuItem.Text = "English"
         '
         'SegítségToolStripMenuItem
         '
@@ -457,8 +457,8 @@ Partial Class main
     Friend WithEvents Button7 As System.Windows.Forms.Button
     Friend WithEvents Button8 As System.Windows.Forms.Button
     Friend WithEvents NyelvekToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents EnglishToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents MagyarToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EnglishToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents MindentAlapraToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents SegítségToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents AProgirólToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem

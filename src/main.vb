@@ -256,11 +256,10 @@ Public Class main
     End Sub
 
     ''' <summary>
-    ''' The item named English is labelled "Magyar" in the designer, so it selects Hungarian;
-    ''' MagyarToolStripMenuItem selects English. settings.ini is rewritten with the current path,
-    ''' which also keeps a folder picked through SA tallózása.
+    ''' Each language item rewrites settings.ini with the current path, which also keeps a folder
+    ''' picked through SA tallózása.
     ''' </summary>
-    Private Sub EnglishToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EnglishToolStripMenuItem.Click
+    Private Sub MagyarToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MagyarToolStripMenuItem.Click
         language = "magyar"
         Dim sw As New System.IO.StreamWriter("settings.ini")
         sw.WriteLine(path)
@@ -269,7 +268,7 @@ Public Class main
         lansel()
     End Sub
 
-    Private Sub MagyarToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MagyarToolStripMenuItem.Click
+    Private Sub EnglishToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EnglishToolStripMenuItem.Click
         language = "english"
         Dim sw As New System.IO.StreamWriter("settings.ini")
         sw.WriteLine(path)

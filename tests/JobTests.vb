@@ -151,7 +151,7 @@ Public Class JobTests
         Run(Sub()
                 Start()
                 Answer(Sub() Forms.main.RídmíToolStripMenuItem.PerformClick(), Shows("readme_eng.txt"))
-                Forms.main.EnglishToolStripMenuItem.PerformClick()
+                Forms.main.MagyarToolStripMenuItem.PerformClick()
                 Answer(Sub() Forms.main.RídmíToolStripMenuItem.PerformClick(), Shows("readme_hun.txt"))
                 Assert.False(Forms.readme.Visible)
             End Sub)
