@@ -59,7 +59,7 @@ Public Class main
     Public language As String
     Public msgbt1, msgbt2, msgbt3, msgbt4, msgbt5, msgbt6, msgbt7, msgbt8, msgbt9 As String
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub main_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 #Region "beállítás"
         If My.Computer.FileSystem.FileExists("settings.ini") = False Then
             Dim fok As Boolean = False
